@@ -45,11 +45,10 @@ Public Class Form1
             While DeckReader.Peek() > -1
                 Dim st As String = DeckReader.ReadLine()
                 DeckList_txt.Text += st & vbCrLf
-                ' A deck line is listed once for each banned entry it contains, so it can appear
-                ' several times.
                 For Each s As String In NG
                     If HasString(st, s) = True Then
                         TextBox1.Text += st & vbCrLf
+                        Exit For
                     End If
                 Next
 
