@@ -36,26 +36,26 @@ Public Class Form1
         'ダイアログを表示する
         If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            Dim DeckReader As New System.IO.StreamReader(ofd.FileName, System.Text.Encoding.GetEncoding("shift_jis"))
-            Dim NGReader As New System.IO.StreamReader(FP & "\NGlist.txt", System.Text.Encoding.GetEncoding("shift_jis"))
-            While NGReader.Peek() > -1
-                NG.Add(NGReader.ReadLine())
-            End While
+            Using DeckReader As New System.IO.StreamReader(ofd.FileName, System.Text.Encoding.GetEncoding("shift_jis"))
+                Using NGReader As New System.IO.StreamReader(FP & "\NGlist.txt", System.Text.Encoding.GetEncoding("shift_jis"))
+                    While NGReader.Peek() > -1
+                        NG.Add(NGReader.ReadLine())
+                    End While
 
-            While DeckReader.Peek() > -1
-                Dim st As String = DeckReader.ReadLine()
-                DeckList_txt.Text += st & vbCrLf
-                For Each s As String In NG
-                    If HasString(st, s) = True Then
-                        TextBox1.Text += st & vbCrLf
-                        Exit For
-                    End If
-                Next
+                    While DeckReader.Peek() > -1
+                        Dim st As String = DeckReader.ReadLine()
+                        DeckList_txt.Text += st & vbCrLf
+                        For Each s As String In NG
+                            If HasString(st, s) = True Then
+                                TextBox1.Text += st & vbCrLf
+                                Exit For
+                            End If
+                        Next
 
 
-            End While
-            DeckReader.Close()
-            NGReader.Close()
+                    End While
+                End Using
+            End Using
         End If
     End Sub
 
